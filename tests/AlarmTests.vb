@@ -1,6 +1,3 @@
-Imports System.Windows.Forms
-Imports Xunit
-
 Public Class AlarmTests
     Implements IDisposable
     Private ReadOnly form As New UselessShit
