@@ -33,6 +33,15 @@ Public Class AlarmTests
         form.StartBTN.PerformClick()
     End Sub
 
+    ' Starts a one-minute alarm, lets it go off at once and shortens the wait between messages.
+    Private Sub RingAlarm()
+        StartAlarm("1")
+        form.Timer.Interval = 10
+        PumpUntil(Function() form.Message_fun.Enabled)
+        Assert.False(form.Timer.Enabled)
+        form.Message_fun.Interval = 10
+    End Sub
+
     <Fact>
     Public Sub StartOpensTheWindow()
         Dim exe = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UselessUtility.exe")
@@ -85,20 +94,13 @@ Public Class AlarmTests
     <Fact>
     Public Sub AlarmShowsTheMessagesThenTakesTheNextRun()
         Dim messages = {"Dude! it's time to wake up", "I'm serius...", "WAKE UP!!!", "Please?", "BLRFDSFGA!", "WAKE UP GOD DAMMIT!", "That's it, I give up"}
-        StartAlarm("1")
-        form.Timer.Interval = 10
-        PumpUntil(Function() form.Message_fun.Enabled)
-        Assert.False(form.Timer.Enabled)
-        form.Message_fun.Interval = 10
+        RingAlarm()
         PumpUntil(Function() form.StartBTN.Enabled)
         Assert.Equal(vbNewLine & String.Join(vbNewLine, messages), form.Message.Text)
         Assert.True(form.Minutes.Enabled)
         Assert.False(form.Message_fun.Enabled)
 
-        StartAlarm("1")
-        form.Timer.Interval = 10
-        PumpUntil(Function() form.Message_fun.Enabled)
-        form.Message_fun.Interval = 10
+        RingAlarm()
         PumpUntil(Function() form.Message.Text <> "")
         Assert.Equal(vbNewLine & messages(0), form.Message.Text)
     End Sub
