@@ -6,7 +6,7 @@ Public Class UselessShit
         ' Input like "0.4" passes, but CInt rounds it to 0 and the next check rejects it.
         If Not IsNumeric(Minutes.Text) Then MsgBox("Enter a value please...") : Exit Sub
         ' Interval is in milliseconds, so 5 minutes gives 300000.
-        If CInt(Minutes.Text) > 0 Then StartBTN.Enabled = False : Minutes.Enabled = False : Timer.Enabled = True : Timer.Interval = 60000 * CInt(Minutes.Text) : Timer.Start() : Message.Text = "" : Me.Height = 96 : Exit Sub
+        If Math.Abs(Math.Round(CDbl(Minutes.Text))) <= Integer.MaxValue \ 60000 AndAlso CInt(Minutes.Text) > 0 Then StartBTN.Enabled = False : Minutes.Enabled = False : Timer.Enabled = True : Timer.Interval = 60000 * CInt(Minutes.Text) : Timer.Start() : Message.Text = "" : Me.Height = 96 : Exit Sub
         MsgBox("Enter a value please...")
     End Sub
     Private Function Funnymessages()

@@ -80,7 +80,7 @@ Public Class AlarmTests
         Using closer As New Timer With {.Interval = 200}
             AddHandler closer.Tick, AddressOf CloseBoxes
             closer.Start()
-            For Each bad In {"", "soon", "0.4"}
+            For Each bad In {"", "soon", "0.4", "35792", "-99999999999"}
                 Dim before = boxesClosed
                 StartAlarm(bad)
                 Assert.Equal(before + 1, boxesClosed)
