@@ -9,11 +9,11 @@ Public Class UselessShit
         If Math.Abs(Math.Round(CDbl(Minutes.Text))) <= Integer.MaxValue \ 60000 AndAlso CInt(Minutes.Text) > 0 Then StartBTN.Enabled = False : Minutes.Enabled = False : Timer.Enabled = True : Timer.Interval = 60000 * CInt(Minutes.Text) : Timer.Start() : Message.Text = "" : Me.Height = 96 : Exit Sub
         MsgBox("Enter a value please...")
     End Sub
-    Private Function Funnymessages()
+    Private Sub Funnymessages()
         Message_fun.Enabled = True
         Message_fun.Start()
         Message_fun.Interval = 5000
-    End Function
+    End Sub
     Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick
         ' Stopping here makes the alarm fire once, not every interval.
         Timer.Enabled = False
